@@ -11,7 +11,9 @@ Public Class frmLogin
         If singleMutex.WaitOne(0, False) Then
             ' This loop has no main form, so it ends only when Application.Exit is called, not
             ' when a window closes.
+            frmLogin.Show()
             Application.Run()
+            My.Settings.Save()
         End If
         singleMutex.Close()
     End Sub

@@ -185,6 +185,13 @@ dgvDetails.CellMouseMove
 
     End Sub
 
+    Private Sub PictureBox4_MouseDown(ByVal sender As Object, _
+    ByVal e As System.Windows.Forms.MouseEventArgs)
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            mouse_offset = New Point(-e.X, -e.Y)
+        End If
+    End Sub
+
     Private Sub PictureBox4_MouseMove(ByVal sender As Object, _
     ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox4.MouseMove
         If e.Button = Windows.Forms.MouseButtons.Left Then
