@@ -209,6 +209,7 @@ Public Class frmLogin
                     newMessagesCount = newMessagesCount + 1
                 End If
             Next
+            ReDim friends(counter, 3)
             counter = 0
             For Each user In users
                 friends(counter, 1) = user.ScreenName

@@ -90,6 +90,7 @@ Partial Class frmMain
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmMain"
+        Me.ShowInTaskbar = False
         Me.Text = "Twitter Logged in"
         Me.TopMost = True
         CType(Me.profilePic, System.ComponentModel.ISupportInitialize).EndInit()

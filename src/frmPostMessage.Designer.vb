@@ -171,9 +171,9 @@ Partial Class frmPostMessage
         Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
         Me.ClientSize = New System.Drawing.Size(337, 593)
+        Me.Controls.Add(Me.lblProcesUpdate)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.PictureBox2)
-        Me.Controls.Add(Me.lblProcesUpdate)
         Me.Controls.Add(Me.txtStatus)
         Me.Controls.Add(Me.btnPost)
         Me.Controls.Add(Me.dgvDetails)
