@@ -9,6 +9,7 @@ Module TestSupport
     Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
     Private uiThread As Threading.Thread
     Private ReadOnly errors As New List(Of Exception)
+    Private ReadOnly messages As New List(Of String)
 
     ' jata's My.Forms: the default instances of its forms on the calling thread.
     Public ReadOnly Property Forms As jata.My.MyProject.MyForms
@@ -19,7 +20,8 @@ Module TestSupport
 
     ' Runs a test's body on the one thread that holds jata's forms (My.Forms keeps its default
     ' instances per thread, and under Mono only that thread's loop ends on Application.Exit),
-    ' then disposes the forms and resets the shared counts. Rethrows what the body threw.
+    ' then hides and disposes the forms (hidden first, or Mono keeps sending a disposed form paint
+    ' messages) and resets the new-post count. Rethrows what the body threw.
     Public Sub OnUiThread(ByVal body As Action)
         If uiThread Is Nothing Then Start()
         Dim failure As Exception = Nothing
@@ -27,8 +29,10 @@ Module TestSupport
         work.Add(Sub()
                      Try
                          errors.Clear()
+                         messages.Clear()
                          body()
                          If errors.Count > 0 Then Throw errors(0)
+                         If messages.Count > 0 Then Throw New Exception("Unexpected message box: " & messages(0))
                      Catch ex As Exception
                          failure = ex
                      Finally
@@ -59,6 +63,14 @@ Module TestSupport
                                             AddHandler Application.ThreadException, Sub(sender, e)
                                                                                         If Not TypeOf e.Exception Is ObjectDisposedException Then errors.Add(e.Exception)
                                                                                     End Sub
+                                            ' Closes every message box (MsgBox is modal), keeping its text.
+                                            Dim closer As New Timer With {.Interval = 100, .Enabled = True}
+                                            AddHandler closer.Tick, Sub()
+                                                                        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                                                            messages.Add(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
+                                                                            box.Close()
+                                                                        Next
+                                                                    End Sub
                                             For Each job As Action In work.GetConsumingEnumerable()
                                                 job()
                                             Next
@@ -105,19 +117,11 @@ Module TestSupport
         Return New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
     End Function
 
-    ' Runs the body, closing each message box that it opens; returns the boxes' texts.
+    ' Runs the body and returns the texts of the message boxes that it opened.
     Public Function MessagesFrom(ByVal body As Action) As List(Of String)
-        Dim texts As New List(Of String)
-        Using closer As New Timer With {.Interval = 100}
-            AddHandler closer.Tick, Sub()
-                                        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                                            texts.Add(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
-                                            box.Close()
-                                        Next
-                                    End Sub
-            closer.Start()
-            body()
-        End Using
+        body()
+        Dim texts As New List(Of String)(messages)
+        messages.Clear()
         Return texts
     End Function
 
