@@ -1,6 +1,7 @@
 ' Part of the stand-ins for the Twitteroo and Yedda libraries: the address of the Twitter service
 ' that both call, and the signed-in request they share. The address comes from the environment
-' variable TWITTER_API_URL, and is the replacement server in stubs/TwitterServer by default.
+' variable TWITTER_API_URL; the replacement server in stubs/TwitterServer compiles this file too
+' and listens there.
 Friend Module TwitterService
     Friend Function BaseUrl() As String
         Dim url As String = Environment.GetEnvironmentVariable("TWITTER_API_URL")

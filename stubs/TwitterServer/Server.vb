@@ -25,9 +25,7 @@ Module Server
                 accounts(parts(0)) = New Account With {.ScreenName = parts(0), .Password = parts(1), .Picture = parts(2).Trim}
             End If
         Next
-        Dim prefix As String = Environment.GetEnvironmentVariable("TWITTER_API_URL")
-        If String.IsNullOrEmpty(prefix) Then prefix = "http://localhost:8765/"
-        If Not prefix.EndsWith("/") Then prefix &= "/"
+        Dim prefix As String = BaseUrl()
         Dim listener As New Net.HttpListener
         listener.Prefixes.Add(prefix)
         listener.Start()
