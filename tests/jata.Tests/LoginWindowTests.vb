@@ -77,11 +77,7 @@ Public Class LoginWindowTests
     <Fact>
     Public Sub DraggingTheHeaderMovesTheWindow()
         OnUiThread(Sub()
-                       Forms.frmLogin.Show()
-                       Cursor.Position = New Point(500, 300)
-                       Raise(Forms.frmLogin.PictureBox3, "MouseDown", LeftButton(40, 10))
-                       Raise(Forms.frmLogin.PictureBox3, "MouseMove", LeftButton(40, 10))
-                       Assert.Equal(New Point(460, 290), Forms.frmLogin.Location)
+                       Assert.Equal(New Point(460, 290), DraggedTo(Forms.frmLogin, Forms.frmLogin.PictureBox3))
                    End Sub)
     End Sub
 End Class

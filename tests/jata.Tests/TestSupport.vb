@@ -125,6 +125,16 @@ Module TestSupport
         Return texts
     End Function
 
+    ' Shows the window and drags its header from (40, 10) with the cursor at screen point
+    ' (500, 300); returns where the window went.
+    Public Function DraggedTo(ByVal window As Form, ByVal header As Control) As Point
+        window.Show()
+        Cursor.Position = New Point(500, 300)
+        Raise(header, "MouseDown", LeftButton(40, 10))
+        Raise(header, "MouseMove", LeftButton(40, 10))
+        Return window.Location
+    End Function
+
     ' Shows the login window and signs in with the Sign In button.
     Public Sub SignIn(ByVal username As String, ByVal password As String)
         Forms.frmLogin.Show()

@@ -68,12 +68,8 @@ Public Class UpdateStatusTests
     <Fact>
     Public Sub HeaderDragsAndItsButtonsClose()
         OnUiThread(Sub()
-                       Forms.frmPostMessage.Show()
-                       Cursor.Position = New Point(500, 300)
-                       Raise(Forms.frmPostMessage.PictureBox4, "MouseDown", LeftButton(40, 10))
-                       Raise(Forms.frmPostMessage.PictureBox4, "MouseMove", LeftButton(40, 10))
-                       Assert.Equal(New Point(460, 290), Forms.frmPostMessage.Location)
                        Dim window As frmPostMessage = Forms.frmPostMessage
+                       Assert.Equal(New Point(460, 290), DraggedTo(window, window.PictureBox4))
                        Raise(window.PictureBox1, "Click", EventArgs.Empty)
                        Assert.True(window.IsDisposed)
                        window = Forms.frmPostMessage
