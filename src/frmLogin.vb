@@ -34,6 +34,10 @@ Public Class frmLogin
             ' cannot be decrypted under another account.
             My.Settings.password = ProtectPassword(txtPassword.Text.Trim)
             My.Settings.rememberUser = True
+        Else
+            My.Settings.username = ""
+            My.Settings.password = ""
+            My.Settings.rememberUser = False
         End If
         txtPassword.Enabled = False
         txtUsername.Enabled = False
@@ -183,7 +187,8 @@ Public Class frmLogin
     Private Sub CheckNewMessages()
         Dim strFriends(,) As String = New String(1, 1) {}
         Dim users As New Users
-        Dim trick As New TwitterooCore(txtUsername.Text.Trim, txtPassword.Text.Trim)
+        ' This runs on the check's own thread, so the boxes are read on the form's thread.
+        Dim trick As TwitterooCore = Invoke(New Func(Of TwitterooCore)(Function() New TwitterooCore(txtUsername.Text.Trim, txtPassword.Text.Trim)))
         Dim row As Integer
         Dim user As User
         Try
@@ -202,7 +207,7 @@ Public Class frmLogin
             Next
             ' Counts rows from the top until one matches the newest post seen before. Two new
             ' posts ahead of it add 2 to newMessagesCount, which is never reset here.
-            For row = 0 To counter
+            For row = 0 To counter - 1
                 If strFriends(row, 2) = friends(0, 2) Then
                     Exit For
                 Else

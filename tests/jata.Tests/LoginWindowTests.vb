@@ -3,25 +3,31 @@ Public Class LoginWindowTests
     Private Const RunKey As String = "Software\Microsoft\Windows\CurrentVersion\Run"
 
     <Fact>
-    Public Sub RememberMeFillsTheBoxesAfterExitAndRestart()
+    Public Sub RememberMeFillsTheBoxesAfterExitAndRestartUntilUnticked()
         OnUiThread(Sub()
+                       Dim signInExitAndRestart = Sub(remember As Boolean)
+                                                      Using signIn As New Timer With {.Interval = 200}
+                                                          AddHandler signIn.Tick, Sub()
+                                                                                      signIn.Stop()
+                                                                                      Forms.frmLogin.chkRememberMe.Checked = remember
+                                                                                      TestSupport.SignIn("alice", "wonderland")
+                                                                                      Forms.frmLogin.TestToolStripMenuItem.PerformClick()
+                                                                                  End Sub
+                                                          signIn.Start()
+                                                          frmLogin.Main()
+                                                      End Using
+                                                      jata.My.MySettings.Default.Reload()
+                                                      Forms.frmLogin.Show()
+                                                  End Sub
                        Try
-                           Using signIn As New Timer With {.Interval = 200}
-                               AddHandler signIn.Tick, Sub()
-                                                           signIn.Stop()
-                                                           Forms.frmLogin.chkRememberMe.Checked = True
-                                                           TestSupport.SignIn("alice", "wonderland")
-                                                           Forms.frmLogin.TestToolStripMenuItem.PerformClick()
-                                                       End Sub
-                               signIn.Start()
-                               frmLogin.Main()
-                           End Using
-                           jata.My.MySettings.Default.Reload()
-                           Forms.frmLogin.Show()
+                           signInExitAndRestart(True)
                            Assert.Equal("alice", Forms.frmLogin.txtUsername.Text)
                            Assert.Equal("wonderland", Forms.frmLogin.txtPassword.Text)
                            Assert.NotEqual("wonderland", jata.My.MySettings.Default.password)
                            Assert.True(Forms.frmLogin.chkRememberMe.Checked)
+                           signInExitAndRestart(False)
+                           Assert.Equal("", Forms.frmLogin.txtUsername.Text & Forms.frmLogin.txtPassword.Text)
+                           Assert.False(Forms.frmLogin.chkRememberMe.Checked)
                        Finally
                            jata.My.MySettings.Default.Reset()
                        End Try
