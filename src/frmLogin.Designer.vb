@@ -26,9 +26,9 @@ Partial Class frmLogin
         Me.Button1 = New System.Windows.Forms.Button
         Me.NotifyIcon1 = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.CtxtMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.Test2ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.TestToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CheckForUpdatesNowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.UpdateStatusToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.PictureBox2 = New System.Windows.Forms.PictureBox
         Me.lblLink = New System.Windows.Forms.LinkLabel
@@ -81,29 +81,29 @@ Partial Class frmLogin
         '
         'CtxtMenu
         '
-        Me.CtxtMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem, Me.Test2ToolStripMenuItem, Me.TestToolStripMenuItem})
+        Me.CtxtMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CheckForUpdatesNowToolStripMenuItem, Me.UpdateStatusToolStripMenuItem, Me.ExitToolStripMenuItem})
         Me.CtxtMenu.Name = "ContextMenuStrip1"
         Me.CtxtMenu.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.CtxtMenu.ShowImageMargin = False
         Me.CtxtMenu.Size = New System.Drawing.Size(173, 92)
         '
-        'AboutToolStripMenuItem
+        'CheckForUpdatesNowToolStripMenuItem
         '
-        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
-        Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(172, 22)
-        Me.AboutToolStripMenuItem.Text = "Check for Updates now"
+        Me.CheckForUpdatesNowToolStripMenuItem.Name = "CheckForUpdatesNowToolStripMenuItem"
+        Me.CheckForUpdatesNowToolStripMenuItem.Size = New System.Drawing.Size(172, 22)
+        Me.CheckForUpdatesNowToolStripMenuItem.Text = "Check for Updates now"
         '
-        'Test2ToolStripMenuItem
+        'UpdateStatusToolStripMenuItem
         '
-        Me.Test2ToolStripMenuItem.Name = "Test2ToolStripMenuItem"
-        Me.Test2ToolStripMenuItem.Size = New System.Drawing.Size(172, 22)
-        Me.Test2ToolStripMenuItem.Text = "Update status"
+        Me.UpdateStatusToolStripMenuItem.Name = "UpdateStatusToolStripMenuItem"
+        Me.UpdateStatusToolStripMenuItem.Size = New System.Drawing.Size(172, 22)
+        Me.UpdateStatusToolStripMenuItem.Text = "Update status"
         '
-        'TestToolStripMenuItem
+        'ExitToolStripMenuItem
         '
-        Me.TestToolStripMenuItem.Name = "TestToolStripMenuItem"
-        Me.TestToolStripMenuItem.Size = New System.Drawing.Size(172, 22)
-        Me.TestToolStripMenuItem.Text = "Exit"
+        Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
+        Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(172, 22)
+        Me.ExitToolStripMenuItem.Text = "Exit"
         '
         'PictureBox1
         '
@@ -222,12 +222,12 @@ Partial Class frmLogin
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents lblLink As System.Windows.Forms.LinkLabel
     Friend WithEvents CtxtMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents TestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Test2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UpdateStatusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents chkRememberMe As System.Windows.Forms.CheckBox
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
     Friend WithEvents tmrCheckNewMessages As System.Windows.Forms.Timer
-    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckForUpdatesNowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents chkStartAutomatic As System.Windows.Forms.CheckBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
 

@@ -11,7 +11,7 @@ Public Class LoginWindowTests
                                                                                       signIn.Stop()
                                                                                       Forms.frmLogin.chkRememberMe.Checked = remember
                                                                                       TestSupport.SignIn("alice", "wonderland")
-                                                                                      Forms.frmLogin.TestToolStripMenuItem.PerformClick()
+                                                                                      Forms.frmLogin.ExitToolStripMenuItem.PerformClick()
                                                                                   End Sub
                                                           signIn.Start()
                                                           frmLogin.Main()

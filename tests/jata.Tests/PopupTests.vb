@@ -40,10 +40,10 @@ Public Class PopupTests
                        Dim now As RareEdge.Twitteroo.Users = Timeline("alice", "wonderland")
                        Assert.Equal(now.Count, GlobalVariables.counter)
                        Assert.Equal(now.Select(Function(u) u.Status.Text), Enumerable.Range(0, now.Count).Select(Function(i) GlobalVariables.friends(i, 2)))
-                       Forms.frmLogin.Test2ToolStripMenuItem.PerformClick()
+                       Forms.frmLogin.UpdateStatusToolStripMenuItem.PerformClick()
                        Assert.Equal("You have 2 new Tweets!", Forms.frmPostMessage.lblProcesUpdate.Text)
                        Forms.frmPostMessage.Close()
-                       Forms.frmLogin.Test2ToolStripMenuItem.PerformClick()
+                       Forms.frmLogin.UpdateStatusToolStripMenuItem.PerformClick()
                        Assert.Equal("", Forms.frmPostMessage.lblProcesUpdate.Text)
                    End Sub)
     End Sub

@@ -6,7 +6,7 @@ Public Class UpdateStatusTests
                        Post("bob", "builder", "Row for the grid")
                        Post("carol", "singer", "Another row")
                        SignIn("alice", "wonderland")
-                       Forms.frmLogin.Test2ToolStripMenuItem.PerformClick()
+                       Forms.frmLogin.UpdateStatusToolStripMenuItem.PerformClick()
                        Dim grid As DataGridView = Forms.frmPostMessage.dgvDetails
                        Assert.Equal(GlobalVariables.counter, grid.Rows.Count)
                        Assert.Equal(GlobalVariables.friends(1, 1), grid.Rows(1).Cells(1).Value)
@@ -44,7 +44,7 @@ Public Class UpdateStatusTests
     Public Sub PlaceholderPostsNothing()
         OnUiThread(Sub()
                        SignIn("alice", "wonderland")
-                       Forms.frmLogin.Test2ToolStripMenuItem.PerformClick()
+                       Forms.frmLogin.UpdateStatusToolStripMenuItem.PerformClick()
                        Dim before As Integer = Timeline("alice", "wonderland").Count
                        Forms.frmPostMessage.btnPost.PerformClick()
                        Assert.Equal(before, Timeline("alice", "wonderland").Count)
@@ -56,7 +56,7 @@ Public Class UpdateStatusTests
     Public Sub RefusedPostShowsTheErrorAndTheMessage()
         OnUiThread(Sub()
                        SignIn("alice", "wonderland")
-                       Forms.frmLogin.Test2ToolStripMenuItem.PerformClick()
+                       Forms.frmLogin.UpdateStatusToolStripMenuItem.PerformClick()
                        Forms.frmLogin.txtPassword.Text = "changed"
                        Forms.frmPostMessage.txtStatus.Text = "Not allowed"
                        Dim messages = MessagesFrom(Sub() Forms.frmPostMessage.btnPost.PerformClick())
