@@ -52,10 +52,10 @@ Public Class frmLogin
             'connect to twitter
             Dim tw As New TwitterooCore(strUsername, strPassword)
             'Store tweets in users collection
-            Dim users As New Users
+            Dim users As Users
             users = tw.GetTimeline(Timeline.Friends_Timeline)
             'This thing above also should've given u a collection of user
-            Dim user As New User
+            Dim user As User
             'Setting counter
             counter = 0
             'Getting the COUNT of tweets
@@ -185,15 +185,14 @@ Public Class frmLogin
         System.Diagnostics.Process.Start("http://www.codeplex.com/jata")
     End Sub
     Private Sub CheckNewMessages()
-        Dim strFriends(,) As String = New String(1, 1) {}
-        Dim users As New Users
+        Dim strFriends(1, 1) As String
+        Dim users As Users
         ' This runs on the check's own thread, so the boxes are read on the form's thread.
-        Dim trick As TwitterooCore = Invoke(New Func(Of TwitterooCore)(Function() New TwitterooCore(txtUsername.Text.Trim, txtPassword.Text.Trim)))
+        Dim tw As TwitterooCore = Invoke(New Func(Of TwitterooCore)(Function() New TwitterooCore(txtUsername.Text.Trim, txtPassword.Text.Trim)))
         Dim row As Integer
         Dim user As User
         Try
-            users = trick.GetTimeline(Timeline.Friends_Timeline)
-            user = New User
+            users = tw.GetTimeline(Timeline.Friends_Timeline)
             counter = 0
             For Each user In users
                 counter = counter + 1

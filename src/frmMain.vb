@@ -8,13 +8,11 @@ Public Class frmMain
         profilePic.Visible = False
         lblName.Visible = False
         lblMessages.Text = "Loading! Please wait..."
-        Dim username As String = frmLogin.txtUsername.Text.Trim()
-        Dim password As String = frmLogin.txtPassword.Text.Trim()
 
         CurrentIndex = 0
         tmrStatus.Enabled = True
-        ' The string converts to 2000 ms, so each post stays for two seconds.
-        tmrStatus.Interval = "2000"
+        ' Each post stays for two seconds.
+        tmrStatus.Interval = 2000
 
         lblName.Visible = True
         profilePic.Visible = True

@@ -92,7 +92,7 @@ dgvDetails.CellMouseMove
 
         ' MousePosition is in screen coordinates, which is what a form's Location uses. The
         ' preview sits 10 px to the right of the cursor.
-        FriendStatus.Location() = New Point(MousePosition.X + 10, MousePosition.Y)
+        FriendStatus.Location = New Point(MousePosition.X + 10, MousePosition.Y)
 
         FriendStatus.lblName.Text = dgvDetails.Rows(e.RowIndex).Cells(1).Value
         FriendStatus.lblMessages.Text = dgvDetails.Rows(e.RowIndex).Cells(2).Value
@@ -110,7 +110,6 @@ dgvDetails.CellMouseMove
         Else
             lblProcesUpdate.Text = "Posting.."
             Dim twitter As New Twitter()
-            Dim xxx As String
             Try
 
                 twitter.Source = "jata"
@@ -118,7 +117,7 @@ dgvDetails.CellMouseMove
 
                 ' Credentials come from frmLogin's text boxes and are trimmed. The status is sent
                 ' as typed, capped at 140 characters by MaxLength.
-                xxx = twitter.Update(frmLogin.txtUsername.Text.Trim, frmLogin.txtPassword.Text.Trim, txtStatus.Text, Yedda.Twitter.OutputFormatType.XML)
+                twitter.Update(frmLogin.txtUsername.Text.Trim, frmLogin.txtPassword.Text.Trim, txtStatus.Text, Yedda.Twitter.OutputFormatType.XML)
 
                 txtStatus.Text = "What are you doing?"
                 lblProcesUpdate.Text = "Done!!"
